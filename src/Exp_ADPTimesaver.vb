@@ -30,7 +30,7 @@ Public Class Exp_ADPTimesaver
         'Calls the NavigateRecords function to write the export file    
         tpPayPeriodFileName = IO.Path.Combine(tpDataPath.Root, cboxCompany.Text)
         tpPayPeriodFileName = IO.Path.Combine(tpPayPeriodFileName, cboxPayPeriods.Text)
-        ' When the period dates cannot be read, the export is skipped without telling the user.
+        ' When the period dates cannot be read, tpGetPeriodDates says why and the export is skipped.
         If tpGetPeriodDates(tpPayPeriodFileName, tpBeginPP, tpEndPP) Then
             NavigateRecords()
         End If
@@ -54,11 +54,13 @@ Public Class Exp_ADPTimesaver
             taExtSystem.Fill(DsExtractData.tblSystem)
             tpDataTable = DsExtractData.tblSystem
             ' Only the first tblSystem row is read. An empty table throws here, and the Catch
-            ' turns that into a False return.
+            ' shows the error and returns False.
             TBegin = tpDataTable.Rows(0)("StartDatePeriod")
             TEnd = tpDataTable.Rows(0)("EndDatePeriod")
             tpGetPeriodDates = True
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            MsgBox("Export was not successful!", MsgBoxStyle.Critical)
         End Try
 
     End Function

@@ -72,13 +72,15 @@ Public Class ExportWindowTests
     End Sub
 
     <Fact>
-    Public Sub ExportWithoutAFileNameOrReadablePeriodWritesNothing()
+    Public Sub ExportWithoutAFileNameOrReadablePeriodSaysSoAndWritesNothing()
         Using data As New DataFolder(), window = data.Open()
             window.TxtFileName.Text = " "
             Assert.Equal({"You must enter a name for the file to continue."}, DataFolder.Answer(Sub() window.BtnExport.PerformClick()))
             window.TxtFileName.Text = "Export.csv"
             window.cboxCompany.Text = "Other"
-            Assert.Empty(DataFolder.Answer(Sub() window.BtnExport.PerformClick()))
+            Dim messages = DataFolder.Answer(Sub() window.BtnExport.PerformClick())
+            Assert.Equal(2, messages.Count)
+            Assert.Equal("Export was not successful!", messages(1))
             Assert.Empty(Directory.GetFiles(Path.Combine(data.Root, "Export")))
         End Using
     End Sub
