@@ -100,176 +100,179 @@ Public Class Exp_ADPTimesaver
         ' CreateText replaces an existing file of the same name.
         Dim tpOutFile As IO.StreamWriter = IO.File.CreateText(tpOutputFile)
 
-        For cnt = 0 To tpDataTable.Rows.Count - 1
-            idxProfile = tpDataTable.Rows(cnt).Item("idxProfile")
-            ' Inactive profiles are skipped before their AltID is looked at.
-            If tpDataTable.Rows(cnt).Item("Active") = True Then
-                With tpADPRecord
-                    .RecType = "018" ' Cannot be changed for any company
-                    .ProcessType = "0" ' Edited this to make field accurate
-                    If Not IsDBNull(tpDataTable.Rows(cnt).Item("AltID")) Then
-                        .BadgeNumber = tpDataTable.Rows(cnt).Item("AltID")
-                    Else
-                        .BadgeNumber = ""
-                    End If
-                    ' Date and time both come from the end of the pay period. "HHmm" is 24-hour,
-                    ' so 2:30 PM gives "1430".
-                    .PayCodeDate = Format(tpEndPP, "MMddyy")
-                    .PayCodeTime = Format(tpEndPP, "HHmm")
-                    .HomeSiteDeptPos = "1"
-                    .TransferCode = "0"
-                    .SiteCode = ""
-                    .DeptCode = ""
-                    .PosCode = ""
-                    .SupervisorPunch = "0"
-                    .Qualifier = 0 ' Not used for ADP Timesaver exports
-                    'Ensures that the Alt ID field contains data before processing employee hours
-                    If .BadgeNumber <> "" Then
-                        ' ClearBeforeFill is set on taTotals, so tblTotals holds only this
-                        ' profile's totals on each pass.
-                        taTotals.FillByPtrProfile(DsExtractData.tblTotals, idxProfile)
-                        Dim tpDataTable1 As DataTable = DsExtractData.tblTotals
-                        If tpDataTable1.Rows.Count > 0 Then
-                            ' Only the first totals row of a profile is exported. A profile with
-                            ' no totals row writes nothing and does not stop the export.
-                            Dim tpTotalsRow As DataRow = tpDataTable1.Rows(0)
-                            'All imported wage codes must be mapped to codes used in LordaRia
-                            .HourPayCodeAmount = Format(tpTotalsRow.Item("RegularTotal") / 60, "0.00")
-                            ' Minutes are turned into hours with two decimals, then the point is
-                            ' removed, giving hundredths of an hour. For example, 450 minutes / 60
-                            ' = 7.5, which becomes "7.50" and then "750".
-                            .HourPayCodeAmount = .HourPayCodeAmount.Replace(".", "")
-                            .PayCode = TxtRegular.Text
-                            ' The string is compared as a number, so a zero total ("0.00" becoming
-                            ' "000") writes no line for that pay code.
-                            If .HourPayCodeAmount > 0 Then
-                                ' Each line has 14 comma-separated fields in this fixed order,
-                                ' ending with Qualifier.
-                                tpOutFile.WriteLine(.RecType & tpDelimiter & _
-                                .ProcessType & tpDelimiter & _
-                                .BadgeNumber & tpDelimiter & _
-                                .PayCodeDate & tpDelimiter & _
-                                .PayCodeTime & tpDelimiter & _
-                                .HomeSiteDeptPos & tpDelimiter & _
-                                .TransferCode & tpDelimiter & _
-                                .SiteCode & tpDelimiter & _
-                                .DeptCode & tpDelimiter & _
-                                .PosCode & tpDelimiter & _
-                                .SupervisorPunch & tpDelimiter & _
-                                .PayCode & tpDelimiter & _
-                                .HourPayCodeAmount & tpDelimiter & _
-                                .Qualifier)
-                            End If
-                            .HourPayCodeAmount = Format(tpTotalsRow.Item("OT1") / 60, "0.00")
-                            .HourPayCodeAmount = .HourPayCodeAmount.Replace(".", "")
-                            .PayCode = TxtOT1.Text
-                            If .HourPayCodeAmount > 0 Then
-                                tpOutFile.WriteLine(.RecType & tpDelimiter & _
-                                .ProcessType & tpDelimiter & _
-                                .BadgeNumber & tpDelimiter & _
-                                .PayCodeDate & tpDelimiter & _
-                                .PayCodeTime & tpDelimiter & _
-                                .HomeSiteDeptPos & tpDelimiter & _
-                                .TransferCode & tpDelimiter & _
-                                .SiteCode & tpDelimiter & _
-                                .DeptCode & tpDelimiter & _
-                                .PosCode & tpDelimiter & _
-                                .SupervisorPunch & tpDelimiter & _
-                                .PayCode & tpDelimiter & _
-                                .HourPayCodeAmount & tpDelimiter & _
-                                .Qualifier)
-                            End If
-                            .HourPayCodeAmount = Format(tpTotalsRow.Item("OT2") / 60, "0.00")
-                            .HourPayCodeAmount = .HourPayCodeAmount.Replace(".", "")
-                            .PayCode = TxtOT2.Text
-                            If .HourPayCodeAmount > 0 Then
-                                tpOutFile.WriteLine(.RecType & tpDelimiter & _
-                                .ProcessType & tpDelimiter & _
-                                .BadgeNumber & tpDelimiter & _
-                                .PayCodeDate & tpDelimiter & _
-                                .PayCodeTime & tpDelimiter & _
-                                .HomeSiteDeptPos & tpDelimiter & _
-                                .TransferCode & tpDelimiter & _
-                                .SiteCode & tpDelimiter & _
-                                .DeptCode & tpDelimiter & _
-                                .PosCode & tpDelimiter & _
-                                .SupervisorPunch & tpDelimiter & _
-                                .PayCode & tpDelimiter & _
-                                .HourPayCodeAmount & tpDelimiter & _
-                                .Qualifier)
-                            End If
-                            .HourPayCodeAmount = Format(tpTotalsRow.Item("VacTotal") / 60, "0.00")
-                            .HourPayCodeAmount = .HourPayCodeAmount.Replace(".", "")
-                            .PayCode = TxtVac.Text
-                            If .HourPayCodeAmount > 0 Then
-                                tpOutFile.WriteLine(.RecType & tpDelimiter & _
-                                .ProcessType & tpDelimiter & _
-                                .BadgeNumber & tpDelimiter & _
-                                .PayCodeDate & tpDelimiter & _
-                                .PayCodeTime & tpDelimiter & _
-                                .HomeSiteDeptPos & tpDelimiter & _
-                                .TransferCode & tpDelimiter & _
-                                .SiteCode & tpDelimiter & _
-                                .DeptCode & tpDelimiter & _
-                                .PosCode & tpDelimiter & _
-                                .SupervisorPunch & tpDelimiter & _
-                                .PayCode & tpDelimiter & _
-                                .HourPayCodeAmount & tpDelimiter & _
-                                .Qualifier)
-                            End If
-                            .HourPayCodeAmount = Format(tpTotalsRow.Item("HolTotal") / 60, "0.00")
-                            .HourPayCodeAmount = .HourPayCodeAmount.Replace(".", "")
-                            .PayCode = TxtHoliday.Text
-                            If .HourPayCodeAmount > 0 Then
-                                tpOutFile.WriteLine(.RecType & tpDelimiter & _
-                                .ProcessType & tpDelimiter & _
-                                .BadgeNumber & tpDelimiter & _
-                                .PayCodeDate & tpDelimiter & _
-                                .PayCodeTime & tpDelimiter & _
-                                .HomeSiteDeptPos & tpDelimiter & _
-                                .TransferCode & tpDelimiter & _
-                                .SiteCode & tpDelimiter & _
-                                .DeptCode & tpDelimiter & _
-                                .PosCode & tpDelimiter & _
-                                .SupervisorPunch & tpDelimiter & _
-                                .PayCode & tpDelimiter & _
-                                .HourPayCodeAmount & tpDelimiter & _
-                                .Qualifier)
-                            End If
-                            .HourPayCodeAmount = Format(tpTotalsRow.Item("SickTotal") / 60, "0.00")
-                            .HourPayCodeAmount = .HourPayCodeAmount.Replace(".", "")
-                            .PayCode = TxtSick.Text
-                            If .HourPayCodeAmount > 0 Then
-                                tpOutFile.WriteLine(.RecType & tpDelimiter & _
-                                .ProcessType & tpDelimiter & _
-                                .BadgeNumber & tpDelimiter & _
-                                .PayCodeDate & tpDelimiter & _
-                                .PayCodeTime & tpDelimiter & _
-                                .HomeSiteDeptPos & tpDelimiter & _
-                                .TransferCode & tpDelimiter & _
-                                .SiteCode & tpDelimiter & _
-                                .DeptCode & tpDelimiter & _
-                                .PosCode & tpDelimiter & _
-                                .SupervisorPunch & tpDelimiter & _
-                                .PayCode & tpDelimiter & _
-                                .HourPayCodeAmount & tpDelimiter & _
-                                .Qualifier)
-                            End If
+        Try
+            For cnt = 0 To tpDataTable.Rows.Count - 1
+                idxProfile = tpDataTable.Rows(cnt).Item("idxProfile")
+                ' Inactive profiles are skipped before their AltID is looked at.
+                If tpDataTable.Rows(cnt).Item("Active") = True Then
+                    With tpADPRecord
+                        .RecType = "018" ' Cannot be changed for any company
+                        .ProcessType = "0" ' Edited this to make field accurate
+                        If Not IsDBNull(tpDataTable.Rows(cnt).Item("AltID")) Then
+                            .BadgeNumber = tpDataTable.Rows(cnt).Item("AltID")
+                        Else
+                            .BadgeNumber = ""
                         End If
-                    Else
-                        varName = tpDataTable.Rows(cnt).Item("NameLong")
-                        Dim msg = "Employee '" & varName & "' does not have a valid Alternative ID number" & vbLf & vbTab & "check the employee profile in Configuration Manager"
-                        MsgBox(msg, MsgBoxStyle.OkOnly, "LordaRia Export")
-                        MsgBox("Export was not successful!", MsgBoxStyle.Critical)
-                        ' The output file is closed with the lines already written for earlier
-                        ' employees still in it.
-                        tpOutFile.Close()
-                        Exit Sub
-                    End If
-                End With
-            End If
-        Next
-        tpOutFile.Close()
+                        ' Date and time both come from the end of the pay period. "HHmm" is 24-hour,
+                        ' so 2:30 PM gives "1430".
+                        .PayCodeDate = Format(tpEndPP, "MMddyy")
+                        .PayCodeTime = Format(tpEndPP, "HHmm")
+                        .HomeSiteDeptPos = "1"
+                        .TransferCode = "0"
+                        .SiteCode = ""
+                        .DeptCode = ""
+                        .PosCode = ""
+                        .SupervisorPunch = "0"
+                        .Qualifier = 0 ' Not used for ADP Timesaver exports
+                        'Ensures that the Alt ID field contains data before processing employee hours
+                        If .BadgeNumber <> "" Then
+                            ' ClearBeforeFill is set on taTotals, so tblTotals holds only this
+                            ' profile's totals on each pass.
+                            taTotals.FillByPtrProfile(DsExtractData.tblTotals, idxProfile)
+                            Dim tpDataTable1 As DataTable = DsExtractData.tblTotals
+                            If tpDataTable1.Rows.Count > 0 Then
+                                ' Only the first totals row of a profile is exported. A profile with
+                                ' no totals row writes nothing and does not stop the export.
+                                Dim tpTotalsRow As DataRow = tpDataTable1.Rows(0)
+                                'All imported wage codes must be mapped to codes used in LordaRia
+                                .HourPayCodeAmount = Format(tpTotalsRow.Item("RegularTotal") / 60, "0.00")
+                                ' Minutes are turned into hours with two decimals, then the point is
+                                ' removed, giving hundredths of an hour. For example, 450 minutes / 60
+                                ' = 7.5, which becomes "7.50" and then "750".
+                                .HourPayCodeAmount = .HourPayCodeAmount.Replace(".", "")
+                                .PayCode = TxtRegular.Text
+                                ' The string is compared as a number, so a zero total ("0.00" becoming
+                                ' "000") writes no line for that pay code.
+                                If .HourPayCodeAmount > 0 Then
+                                    ' Each line has 14 comma-separated fields in this fixed order,
+                                    ' ending with Qualifier.
+                                    tpOutFile.WriteLine(.RecType & tpDelimiter & _
+                                    .ProcessType & tpDelimiter & _
+                                    .BadgeNumber & tpDelimiter & _
+                                    .PayCodeDate & tpDelimiter & _
+                                    .PayCodeTime & tpDelimiter & _
+                                    .HomeSiteDeptPos & tpDelimiter & _
+                                    .TransferCode & tpDelimiter & _
+                                    .SiteCode & tpDelimiter & _
+                                    .DeptCode & tpDelimiter & _
+                                    .PosCode & tpDelimiter & _
+                                    .SupervisorPunch & tpDelimiter & _
+                                    .PayCode & tpDelimiter & _
+                                    .HourPayCodeAmount & tpDelimiter & _
+                                    .Qualifier)
+                                End If
+                                .HourPayCodeAmount = Format(tpTotalsRow.Item("OT1") / 60, "0.00")
+                                .HourPayCodeAmount = .HourPayCodeAmount.Replace(".", "")
+                                .PayCode = TxtOT1.Text
+                                If .HourPayCodeAmount > 0 Then
+                                    tpOutFile.WriteLine(.RecType & tpDelimiter & _
+                                    .ProcessType & tpDelimiter & _
+                                    .BadgeNumber & tpDelimiter & _
+                                    .PayCodeDate & tpDelimiter & _
+                                    .PayCodeTime & tpDelimiter & _
+                                    .HomeSiteDeptPos & tpDelimiter & _
+                                    .TransferCode & tpDelimiter & _
+                                    .SiteCode & tpDelimiter & _
+                                    .DeptCode & tpDelimiter & _
+                                    .PosCode & tpDelimiter & _
+                                    .SupervisorPunch & tpDelimiter & _
+                                    .PayCode & tpDelimiter & _
+                                    .HourPayCodeAmount & tpDelimiter & _
+                                    .Qualifier)
+                                End If
+                                .HourPayCodeAmount = Format(tpTotalsRow.Item("OT2") / 60, "0.00")
+                                .HourPayCodeAmount = .HourPayCodeAmount.Replace(".", "")
+                                .PayCode = TxtOT2.Text
+                                If .HourPayCodeAmount > 0 Then
+                                    tpOutFile.WriteLine(.RecType & tpDelimiter & _
+                                    .ProcessType & tpDelimiter & _
+                                    .BadgeNumber & tpDelimiter & _
+                                    .PayCodeDate & tpDelimiter & _
+                                    .PayCodeTime & tpDelimiter & _
+                                    .HomeSiteDeptPos & tpDelimiter & _
+                                    .TransferCode & tpDelimiter & _
+                                    .SiteCode & tpDelimiter & _
+                                    .DeptCode & tpDelimiter & _
+                                    .PosCode & tpDelimiter & _
+                                    .SupervisorPunch & tpDelimiter & _
+                                    .PayCode & tpDelimiter & _
+                                    .HourPayCodeAmount & tpDelimiter & _
+                                    .Qualifier)
+                                End If
+                                .HourPayCodeAmount = Format(tpTotalsRow.Item("VacTotal") / 60, "0.00")
+                                .HourPayCodeAmount = .HourPayCodeAmount.Replace(".", "")
+                                .PayCode = TxtVac.Text
+                                If .HourPayCodeAmount > 0 Then
+                                    tpOutFile.WriteLine(.RecType & tpDelimiter & _
+                                    .ProcessType & tpDelimiter & _
+                                    .BadgeNumber & tpDelimiter & _
+                                    .PayCodeDate & tpDelimiter & _
+                                    .PayCodeTime & tpDelimiter & _
+                                    .HomeSiteDeptPos & tpDelimiter & _
+                                    .TransferCode & tpDelimiter & _
+                                    .SiteCode & tpDelimiter & _
+                                    .DeptCode & tpDelimiter & _
+                                    .PosCode & tpDelimiter & _
+                                    .SupervisorPunch & tpDelimiter & _
+                                    .PayCode & tpDelimiter & _
+                                    .HourPayCodeAmount & tpDelimiter & _
+                                    .Qualifier)
+                                End If
+                                .HourPayCodeAmount = Format(tpTotalsRow.Item("HolTotal") / 60, "0.00")
+                                .HourPayCodeAmount = .HourPayCodeAmount.Replace(".", "")
+                                .PayCode = TxtHoliday.Text
+                                If .HourPayCodeAmount > 0 Then
+                                    tpOutFile.WriteLine(.RecType & tpDelimiter & _
+                                    .ProcessType & tpDelimiter & _
+                                    .BadgeNumber & tpDelimiter & _
+                                    .PayCodeDate & tpDelimiter & _
+                                    .PayCodeTime & tpDelimiter & _
+                                    .HomeSiteDeptPos & tpDelimiter & _
+                                    .TransferCode & tpDelimiter & _
+                                    .SiteCode & tpDelimiter & _
+                                    .DeptCode & tpDelimiter & _
+                                    .PosCode & tpDelimiter & _
+                                    .SupervisorPunch & tpDelimiter & _
+                                    .PayCode & tpDelimiter & _
+                                    .HourPayCodeAmount & tpDelimiter & _
+                                    .Qualifier)
+                                End If
+                                .HourPayCodeAmount = Format(tpTotalsRow.Item("SickTotal") / 60, "0.00")
+                                .HourPayCodeAmount = .HourPayCodeAmount.Replace(".", "")
+                                .PayCode = TxtSick.Text
+                                If .HourPayCodeAmount > 0 Then
+                                    tpOutFile.WriteLine(.RecType & tpDelimiter & _
+                                    .ProcessType & tpDelimiter & _
+                                    .BadgeNumber & tpDelimiter & _
+                                    .PayCodeDate & tpDelimiter & _
+                                    .PayCodeTime & tpDelimiter & _
+                                    .HomeSiteDeptPos & tpDelimiter & _
+                                    .TransferCode & tpDelimiter & _
+                                    .SiteCode & tpDelimiter & _
+                                    .DeptCode & tpDelimiter & _
+                                    .PosCode & tpDelimiter & _
+                                    .SupervisorPunch & tpDelimiter & _
+                                    .PayCode & tpDelimiter & _
+                                    .HourPayCodeAmount & tpDelimiter & _
+                                    .Qualifier)
+                                End If
+                            End If
+                        Else
+                            varName = tpDataTable.Rows(cnt).Item("NameLong")
+                            Dim msg = "Employee '" & varName & "' does not have a valid Alternative ID number" & vbLf & vbTab & "check the employee profile in Configuration Manager"
+                            MsgBox(msg, MsgBoxStyle.OkOnly, "LordaRia Export")
+                            MsgBox("Export was not successful!", MsgBoxStyle.Critical)
+                            ' The output file is closed with the lines already written for earlier
+                            ' employees still in it.
+                            tpOutFile.Close()
+                            Exit Sub
+                        End If
+                    End With
+                End If
+            Next
+        Finally
+            tpOutFile.Close()
+        End Try
         MsgBox("The export was created successfully!", MsgBoxStyle.Information, "Successful Export")
     End Sub
 
