@@ -277,8 +277,6 @@ Public Class Exp_ADPTimesaver
     End Sub
 
     Sub GetADPTimeSaverDefinitions()
-        Dim D() As String
-        Dim S1 As String
         Dim dxList() As String
         Dim FileDir As String
         Dim MyFile As String
@@ -294,8 +292,6 @@ Public Class Exp_ADPTimesaver
                 ' The split is on the carriage return only, so each later piece starts with a line
                 ' feed that Trim removes.
                 dxList = MyFile.Split(vbCrLf)
-                S1 = Chr(34) & ","
-                D = dxList(0).Split(S1)
                 ' Indexes follow the line order written by SetADPTimeSaverDefinitions: 0 is the
                 ' version, 1 is the separator, and 2–9 are the settings. A shorter file throws
                 ' partway through. Fields set before the throw keep the file values, and the rest
