@@ -129,11 +129,11 @@ Public Class Exp_ADPTimesaver
                             ' ClearBeforeFill is set on taTotals, so tblTotals holds only this
                             ' profile's totals on each pass.
                             taTotals.FillByPtrProfile(DsExtractData.tblTotals, idxProfile)
-                            Dim tpDataTable1 As DataTable = DsExtractData.tblTotals
-                            If tpDataTable1.Rows.Count > 0 Then
+                            Dim tpTotalsTable As DataTable = DsExtractData.tblTotals
+                            If tpTotalsTable.Rows.Count > 0 Then
                                 ' Only the first totals row of a profile is exported. A profile with
                                 ' no totals row writes nothing and does not stop the export.
-                                Dim tpTotalsRow As DataRow = tpDataTable1.Rows(0)
+                                Dim tpTotalsRow As DataRow = tpTotalsTable.Rows(0)
                                 'All imported wage codes must be mapped to codes used in LordaRia
                                 .HourPayCodeAmount = Format(tpTotalsRow.Item("RegularTotal") / 60, "0.00")
                                 ' Minutes are turned into hours with two decimals, then the point is
